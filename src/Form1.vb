@@ -408,7 +408,7 @@ Public Class Form1
         Dim C1, n As Single
         ' Re = u·d/ν with everything in SI units. For example, u = 1 m/s, d = 0.025 m and ν =
         ' 1.5e-5 m²/s give Re ≈ 1667, which selects C1 = 0.26 and n = 0.6.
-        Re = Val(coolant_speed * cylinder_diameter / kinematic_visco)
+        Re = coolant_speed * cylinder_diameter / kinematic_visco
         ' Select Case takes the first matching Case, so the boundary values 40, 1000 and 200000
         ' fall into the lower band. Exactly 1e6 still matches the 200e3 To 1e6 band before the Is
         ' >= 1e6 rejection.
