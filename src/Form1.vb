@@ -351,9 +351,8 @@ Public Class Form1
                 T_min = Tmin(3)
             ' Lubricating oil is evaluated as a power law a·T^b instead of through the polynomial
             ' helpers, so only nu(4,0..1) and Pr(4,0..1) are read here. For example, at 300 K,
-            ' 1.58193e34 × 300^-15.1018 ≈ 6.2e-4 m²/s. This Case is matched by a literal string,
-            ' so renaming coolant_name(4) needs the same change here.
-            Case "潤滑油(常圧下)"
+            ' 1.58193e34 × 300^-15.1018 ≈ 6.2e-4 m²/s.
+            Case coolant_name(4)
                 coolant_thermal_conductivity = CoolantThermalConductivity(4)
                 kinematic_visco = nu(4, 0) * coolant_temp ^ nu(4, 1)
                 Pr_inf = Pr(4, 0) * coolant_temp ^ Pr(4, 1)
